@@ -31,7 +31,7 @@ Public Class frmVSPBlank
     End Sub
 
     Public Sub AddFGLine(ByVal psLine As String)
-        fgPrint.AddItem(Replace(psLine, "#", vbTab))
+        fgPrint.AddItem(psLine.Replace("#", vbTab))
     End Sub
 
     Public Function IsPrinterInstalled(ByVal psName As String) As Boolean
