@@ -29,7 +29,7 @@ Public Class FitsConnection
     End Function
 
     ' New SQL names its values @p0, @p1 … in the order given.
-    Public Function Execute(ByVal psSQL As String, ByVal ParamArray pvValues() As Object) As FitsRS
+    Public Function Execute(ByVal psSQL As String, ByVal pvValues() As Object) As FitsRS
         Return RunSQL(psSQL, 0, pvValues)
     End Function
 

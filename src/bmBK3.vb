@@ -26,7 +26,7 @@ Public Module bmBK3
         vSQL = "SELECT COALESCE(SUM(SaleAmt), 0), COALESCE(SUM(NetAmt), 0), COALESCE(SUM(CustCount), 0), COUNT(*)"
         vSQL += " FROM SALECHECK"
         vSQL += " WHERE OpDate = @p0 AND CheckTime >= @p1 AND CheckTime < @p2"
-        rs = goFC.Execute(vSQL, Format(ldDate, "yyyy-MM-dd"), pvTimeB, pvTimeE)
+        rs = goFC.Execute(vSQL, New Object() {Format(ldDate, "yyyy-MM-dd"), pvTimeB, pvTimeE})
         pvOut1 = CDec(rs(0))
         pvAmt = CDec(rs(1))
         pvCustCount = CLng(rs(2))

@@ -15,16 +15,16 @@ Module TestData
             goFC.Execute(IO.File.ReadAllText("schema.sql"))
             ' Stored out of ListNo order.
             vSQL = "INSERT INTO RPTTIMESET VALUES (@p0, @p1, @p2, @p3, NULL)"
-            goFC.Execute(vSQL, 2, "午餐", "11:00", "14:00")
-            goFC.Execute(vSQL, 1, "早餐", "07:00", "11:00")
-            goFC.Execute(vSQL, 3, "晚餐", "17:00", "21:00")
+            goFC.Execute(vSQL, {2, "午餐", "11:00", "14:00"})
+            goFC.Execute(vSQL, {1, "早餐", "07:00", "11:00"})
+            goFC.Execute(vSQL, {3, "晚餐", "17:00", "21:00"})
             vSQL = "INSERT INTO SALECHECK VALUES (@p0, @p1, @p2, @p3, @p4)"
-            goFC.Execute(vSQL, "2026-11-02", "07:30", 100, 90, 2)
-            goFC.Execute(vSQL, "2026-11-02", "10:59", 20, 18, 1)
-            goFC.Execute(vSQL, "2026-11-02", "11:00", 300, 280, 3)
-            goFC.Execute(vSQL, "2026-11-02", "14:00", 50, 45, 1)
-            goFC.Execute(vSQL, "2026-11-04", "18:00", 500, 450, 4)
-            goFC.Execute(vSQL, "2026-11-08", "12:00", 1000, 900, 5)
+            goFC.Execute(vSQL, {"2026-11-02", "07:30", 100, 90, 2})
+            goFC.Execute(vSQL, {"2026-11-02", "10:59", 20, 18, 1})
+            goFC.Execute(vSQL, {"2026-11-02", "11:00", 300, 280, 3})
+            goFC.Execute(vSQL, {"2026-11-02", "14:00", 50, 45, 1})
+            goFC.Execute(vSQL, {"2026-11-04", "18:00", 500, 450, 4})
+            goFC.Execute(vSQL, {"2026-11-08", "12:00", 1000, 900, 5})
             mStarted = True
         End If
         IO.File.Delete(gERRFile)
