@@ -1,12 +1,10 @@
-Imports System.Data.Common
-
 ''' <summary>
 ''' The database connection of goFC, opened through the ADO.NET provider of its DBType.
 ''' </summary>
 Public Class FitsConnection
     Implements IConnection
 
-    Private moConn As DbConnection
+    Private moConn As Data.Common.DbConnection
 
     Public Sub New(ByVal pDBType As DBType, ByVal psConnStr As String)
         Dim lsProvider As String
@@ -18,7 +16,7 @@ Public Class FitsConnection
             Case DBType.Oracle : lsProvider = "Oracle.ManagedDataAccess.Client"
             Case Else : Throw New ArgumentException("DBType: " & pDBType.ToString())
         End Select
-        moConn = DbProviderFactories.GetFactory(lsProvider).CreateConnection()
+        moConn = Data.Common.DbProviderFactories.GetFactory(lsProvider).CreateConnection()
         moConn.ConnectionString = psConnStr
         moConn.Open()
     End Sub
@@ -34,15 +32,15 @@ Public Class FitsConnection
     End Function
 
     Private Function RunSQL(ByVal psSQL As String, ByRef piRecAffected As Integer, ByVal pvValues() As Object) As FitsRS
-        Using loCmd As DbCommand = moConn.CreateCommand()
+        Using loCmd As Data.Common.DbCommand = moConn.CreateCommand()
             loCmd.CommandText = psSQL
             For i As Integer = 0 To pvValues.Length - 1
-                Dim loParam As DbParameter = loCmd.CreateParameter()
+                Dim loParam As Data.Common.DbParameter = loCmd.CreateParameter()
                 loParam.ParameterName = "@p" & i
                 loParam.Value = pvValues(i)
                 loCmd.Parameters.Add(loParam)
             Next
-            Dim loReader As DbDataReader = loCmd.ExecuteReader()
+            Dim loReader As Data.Common.DbDataReader = loCmd.ExecuteReader()
             RunSQL = New FitsRS(loReader)
             loReader.Close()
             piRecAffected = loReader.RecordsAffected

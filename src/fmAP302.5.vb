@@ -1,5 +1,3 @@
-Imports C1.Win.C1FlexGrid.Classic
-
 Partial Public Class fmAP302
     Inherits System.Windows.Forms.Form
 
@@ -140,7 +138,7 @@ ErrHand:
     ''' </summary>
     Private Sub cmdPrintDay1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrintDay1.Click
         On Error GoTo ErrHand
-        Dim loGrid As C1FlexGridClassic = fgDayRpt
+        Dim loGrid As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic = fgDayRpt
         Dim vHeader As String = "", vLine As String
         Dim ll_r, ll_c As Integer
 
