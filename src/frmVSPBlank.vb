@@ -7,8 +7,8 @@ Public Class frmVSPBlank
 
     Public fvHeader As String = ""
     Public fvProgID As String = ""
-    Friend WithEvents vsp As New VSPrinter8Lib.VSPrinter
-    Friend WithEvents fgPrint As New C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
+    Friend vsp As New VSPrinter8Lib.VSPrinter
+    Friend fgPrint As New C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
 
     Public Sub New()
         vsp.Dock = DockStyle.Fill

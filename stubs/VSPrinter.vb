@@ -68,7 +68,7 @@ Namespace VSPrinter8Lib
 
         Private Sub AddLine(ByVal psText As String)
             Items.Add(psText)
-            CurrentY += CInt(FontSize * 2 * LineSpacing / 10)
+            CurrentY += CInt(FontSize * 20 * LineSpacing / 100)
         End Sub
     End Class
 End Namespace
