@@ -4,8 +4,8 @@
 Public Module bmBK3
     ''' <summary>
     ''' Sums the checks of business date pvDate (a Date, or text in gCalendar) whose time is in
-    ''' [pvTimeB, pvTimeE): pvOut1 gross sales, pvAmt net sales, pvCustCount guests and pvOut7
-    ''' the number of checks. pvOut2 to pvOut6 are 0.
+    ''' [pvTimeB, pvTimeE): pvOut1 gross sales, pvAmt net sales, pvCustCount and pvOut7 guests.
+    ''' pvOut2 to pvOut6 are 0.
     ''' </summary>
     Public Sub CalcTimeSales(ByVal pvDate As Object, ByVal pvTimeB As Object, ByVal pvTimeE As Object, _
             ByRef pvOut1 As Object, ByRef pvOut2 As Object, ByRef pvOut3 As Object, _
@@ -23,14 +23,14 @@ Public Module bmBK3
             ldDate = Date.ParseExact(pvDate, gCalendar, Globalization.CultureInfo.InvariantCulture)
         End If
 
-        vSQL = "SELECT COALESCE(SUM(SaleAmt), 0), COALESCE(SUM(NetAmt), 0), COALESCE(SUM(CustCount), 0), COUNT(*)"
+        vSQL = "SELECT COALESCE(SUM(SaleAmt), 0), COALESCE(SUM(NetAmt), 0), COALESCE(SUM(CustCount), 0)"
         vSQL += " FROM SALECHECK"
         vSQL += " WHERE OpDate = @p0 AND CheckTime >= @p1 AND CheckTime < @p2"
         rs = goFC.Execute(vSQL, New Object() {Format(ldDate, "yyyy-MM-dd"), pvTimeB, pvTimeE})
         pvOut1 = CDec(rs(0))
         pvAmt = CDec(rs(1))
         pvCustCount = CLng(rs(2))
-        pvOut7 = CLng(rs(3))
+        pvOut7 = pvCustCount
 
 ExitSub:
         On Error Resume Next

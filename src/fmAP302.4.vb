@@ -36,7 +36,8 @@ Partial Public Class fmAP302
         DoEvents()
 
         i_Day = 1
-        ' Column i_Day 1 is the entered date itself; columns 2 to 5 step back one to four days.
+        ' Column i_Day 1 is the entered date itself; columns 2 and 3 step back one and two days, 4 and 5
+        ' one and two weeks.
         cNDate = txtDateE.Text
         msg = _T("計算日期", "") & ":" & Format(cNDate, gCalendar)
         DisplblMsg(lblMsg, msg, 0)
@@ -160,7 +161,7 @@ Partial Public Class fmAP302
 
         i_Day = 4
         cNDate = CVDate(txtDateE.Text)
-        cNDate = DateAdd(DateInterval.Day, -3, CDate(cNDate))
+        cNDate = DateAdd(DateInterval.Day, -7, CDate(cNDate))
         msg = _T("計算日期", "") & ":" & Format(cNDate, gCalendar)
         DisplblMsg(lblMsg, msg, 0)
         Ndays = 0
@@ -196,7 +197,7 @@ Partial Public Class fmAP302
 
         i_Day = 5
         cNDate = CVDate(txtDateE.Text)
-        cNDate = DateAdd(DateInterval.Day, -4, CDate(cNDate))
+        cNDate = DateAdd(DateInterval.Day, -14, CDate(cNDate))
         msg = _T("計算日期", "") & ":" & Format(cNDate, gCalendar)
         DisplblMsg(lblMsg, msg, 0)
         Ndays = 0

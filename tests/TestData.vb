@@ -2,7 +2,7 @@
 
 ''' <summary>
 ''' Starts the program's own way once against the test database, with slots and checks of the
-''' week of Monday 2026-11-02, and drives the form's controls.
+''' week of Monday 2026-11-02 and a lunch of the Monday after, and drives the form's controls.
 ''' </summary>
 Module TestData
     Private mStarted As Boolean
@@ -25,6 +25,7 @@ Module TestData
             goFC.Execute(vSQL, {"2026-11-02", "14:00", 50, 45, 1})
             goFC.Execute(vSQL, {"2026-11-04", "18:00", 500, 450, 4})
             goFC.Execute(vSQL, {"2026-11-08", "12:00", 1000, 900, 5})
+            goFC.Execute(vSQL, {"2026-11-09", "12:30", 700, 630, 4})
             mStarted = True
         End If
         IO.File.Delete(gERRFile)
