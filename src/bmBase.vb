@@ -71,8 +71,18 @@ Public Module bmBase
         Return IO.File.Exists(psPath)
     End Function
 
-    ' Opens the text file in the system's viewer.
+    ' Shows the text file in a plain read-only window of the program's own, modeless.
     Public Sub OpenTxtFile(ByVal psPath As String)
-        Process.Start(psPath)
+        Dim loForm As New Form
+        Dim loText As New TextBox
+
+        loText.Multiline = True
+        loText.ReadOnly = True
+        loText.ScrollBars = ScrollBars.Both
+        loText.Dock = DockStyle.Fill
+        loText.Text = IO.File.ReadAllText(psPath)
+        loForm.Controls.Add(loText)
+        loForm.Text = psPath
+        loForm.Show()
     End Sub
 End Module

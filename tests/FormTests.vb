@@ -15,9 +15,14 @@ Public Class FormTests
     End Sub
 
     <Fact>
-    Public Sub LogLabels_SayWhenTheFileIsMissing()
+    Public Sub LogLabels_ShowTheLogInAWindow_SayWhenTheFileIsMissing()
         Using frm As fmAP302 = NewForm()
             Dim lsLog As String = gLOGFile, lsErr As String = gERRFile
+            ClickWithDialog(frm.lblDate, Sub(f)
+                                             Assert.Equal(lsLog, f.Text)
+                                             Assert.Equal(IO.File.ReadAllText(lsLog), f.Controls.OfType(Of TextBox)().Single().Text)
+                                         End Sub)
+            Assert.Equal("", ErrFile())
             gLOGFile = "missing.log" : gERRFile = "missing.err"
             Raise(frm.lblDate, "OnDoubleClick", EventArgs.Empty)
             Assert.Equal("沒找到檔案:missing.log", frm.lblMsg.Text)
