@@ -13,6 +13,7 @@ Partial Public Class fmAP302
         loCal.MaxSelectionCount = 1
         loCal.SetDate(CVDate(sender.Text))
         AddHandler loCal.DateSelected, AddressOf calDate_DateSelected
+        loCal.Font = sender.Font
         loForm.Controls.Add(loCal)
         loForm.FormBorderStyle = FormBorderStyle.FixedDialog
         loForm.StartPosition = FormStartPosition.CenterParent

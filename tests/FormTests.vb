@@ -39,6 +39,7 @@ Public Class FormTests
             ClickWithDialog(frm.txtDateB, Sub(f)
                                               Dim loCal As MonthCalendar = f.Controls.OfType(Of MonthCalendar)().Single()
                                               Assert.Equal(#11/2/2026#, loCal.SelectionStart)
+                                              Assert.Equal(frm.txtDateB.Font, loCal.Font)
                                               loCal.SetDate(#11/20/2026#)
                                               Raise(loCal, "OnDateSelected", New DateRangeEventArgs(#11/20/2026#, #11/20/2026#))
                                           End Sub)
