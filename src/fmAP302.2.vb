@@ -299,9 +299,10 @@ ErrHand:
         ' replaces the App.UpdateDate tooltip set in initForm.
         loInfo = My.Computer.FileSystem.GetFileInfo(vPath & "\" & vFileName)
         Dim v As Object = loInfo.CreationTime
-        Dim oTooltip As ToolTip
+        ' One tooltip for every click, released with the form.
+        Static oTooltip As ToolTip
 
-        oTooltip = New ToolTip
+        If oTooltip Is Nothing Then oTooltip = New ToolTip(components)
         oTooltip.SetToolTip(lblProgID, v)
 
 ExitSub:
@@ -497,6 +498,7 @@ getNextDate:
 
         ' Shown only after EndDoc, so the preview holds every week block.
         Call frmPrintForm.ShowDialog()
+        frmPrintForm.Dispose()
         Cursor = Cursors.Default
 
 EEEND:

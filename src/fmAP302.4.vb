@@ -88,7 +88,7 @@ Partial Public Class fmAP302
         cNDate = CVDate(txtDateE.Text)
         ' Each day's date is rebuilt from the text box, not from the previous day's value.
         cNDate = DateAdd(DateInterval.Day, -1, CDate(cNDate))
-        msg = _T("計算日期", "") & ":" & cNDate
+        msg = _T("計算日期", "") & ":" & Format(cNDate, gCalendar)
         DisplblMsg(lblMsg, msg, 0)
         Ndays = 0
         For i = 2 To fgDayRpt.Rows - 1

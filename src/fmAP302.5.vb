@@ -115,6 +115,7 @@ ErrHand:
 
         Call frmPrintForm.vsp.EndDoc()
         Call frmPrintForm.ShowDialog()
+        frmPrintForm.Dispose()
 
 ExitSub:
         On Error Resume Next
@@ -166,6 +167,7 @@ ErrHand:
 
         Call frmPrintForm.vsp.EndDoc()
         Call frmPrintForm.ShowDialog()
+        frmPrintForm.Dispose()
 
 ExitSub:
         On Error Resume Next
