@@ -2,7 +2,7 @@ Partial Public Class fmAP302
     Inherits System.Windows.Forms.Form
 
     Private Sub cmdQryDay_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdQryDay.Click
-        On Error GoTo ERROR_Renamed
+        On Error GoTo ErrHand
 
         Dim sql As String
         Dim msg As String
@@ -28,10 +28,10 @@ Partial Public Class fmAP302
         sql = ""
 
         ' Data rows start at row 2, so a grid with only its header rows has nothing to compute.
-        If fgDayRpt.Rows <= 2 Then GoTo EXIT_Renamed
+        If fgDayRpt.Rows <= 2 Then GoTo ExitSub
 
         ' The button is hidden while DoEvents lets the UI repaint, so it cannot be clicked again
-        ' mid-run. EXIT_Renamed shows it again.
+        ' mid-run. ExitSub shows it again.
         cmdQryDay.Visible = False
         DoEvents()
 
@@ -240,23 +240,23 @@ Partial Public Class fmAP302
             fgDayRpt.Visible = True
         End If
 
-EXIT_Renamed:
+ExitSub:
         ' Errors are ignored here so that restoring the button cannot jump back into the error
         ' handler.
         On Error Resume Next
         cmdQryDay.Visible = True
         Exit Sub
 
-ERROR_Renamed:
-        ' After the error is reported, control goes to EXIT_Renamed so the button always comes
+ErrHand:
+        ' After the error is reported, control goes to ExitSub so the button always comes
         ' back.
         ErrorProc("cmdQryDay_Click")
-        GoTo EXIT_Renamed
+        GoTo ExitSub
         Resume Next
     End Sub
 
     Private Sub chkDispCustPrice_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkDispCustPrice.CheckedChanged
-        On Error GoTo ERROR_Renamed
+        On Error GoTo ErrHand
 
         Dim sql As String
         Dim msg As String
@@ -273,13 +273,13 @@ ERROR_Renamed:
             fgDayRpt.Visible = True
         End If
 
-EXIT_Renamed:
+ExitSub:
         On Error Resume Next
         Exit Sub
 
-ERROR_Renamed:
+ErrHand:
         ErrorProc("chkDispCustPrice_CheckedChanged")
-        GoTo EXIT_Renamed
+        GoTo ExitSub
         Resume Next
     End Sub
 End Class

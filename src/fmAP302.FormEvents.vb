@@ -353,7 +353,7 @@ ErrHand:
         If aDateE < aDateS Then
             lsStr = _T("結束日期比開始日期大, 請檢查", "")
             DisplblMsg(lblMsg, lsStr, 0)
-            GoTo EEEND
+            GoTo ExitSub
         End If
         lsStr = _T("資料準備中, 請稍候..", "")
         DisplblMsg(lblMsg, lsStr, 0)
@@ -501,12 +501,12 @@ getNextDate:
         frmPrintForm.Dispose()
         Cursor = Cursors.Default
 
-EEEND:
+ExitSub:
         On Error Resume Next
         Cursor = Cursors.Default
         Exit Sub
 ErrHand:
-        ErrorProc("cmdPrint_Click") : Resume EEEND
+        ErrorProc("cmdPrint_Click") : Resume ExitSub
         Resume Next
     End Sub
 
