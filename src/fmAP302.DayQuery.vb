@@ -4,28 +4,26 @@ Partial Public Class fmAP302
     Private Sub cmdQryDay_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdQryDay.Click
         On Error GoTo ErrHand
 
-        Dim sql As String
         Dim msg As String
-        Dim dTmp As Object
+        Dim vSales As Object
         Dim i As Object
         Dim cNDate As Object
         Dim i_Day As Object
-        Dim ld As Object
-        Dim lj As Object
-        Dim xF As Object
-        Dim xG As Object
-        Dim xX As Object
-        Dim xB As Object
-        Dim xM As Object
-        Dim xI As Object
-        Dim xJ As Object
-        Dim xL As Object
-        Dim xN As Object
-        Dim Ndays As Object
-        Dim pre_j As Object
+        Dim vCustCount As Object
+        Dim vOut7 As Object
+        Dim vTimeB As Object
+        Dim vTimeE As Object
+        Dim vOut1 As Object
+        Dim vOut2 As Object
+        Dim vOut6 As Object
+        Dim vOut3 As Object
+        Dim vOut4 As Object
+        Dim vOut5 As Object
+        Dim vAmt As Object
+        Dim vSumAmt As Object
+        Dim vAvg As Object
 
         msg = ""
-        sql = ""
 
         ' Data rows start at row 2, so a grid with only its header rows has nothing to compute.
         If fgDayRpt.Rows <= 2 Then GoTo ExitSub
@@ -41,45 +39,45 @@ Partial Public Class fmAP302
         cNDate = txtDateE.Text
         msg = _T("計算日期", "") & ":" & Format(cNDate, gCalendar)
         DisplblMsg(lblMsg, msg, 0)
-        Ndays = 0
-        ' Each row's columns 6 and 7 are passed to CalcTimeSales as xF and xG for that row's slot.
+        vSumAmt = 0
+        ' Each row's slot start and end times go to CalcTimeSales.
         For i = 2 To fgDayRpt.Rows - 1
-            xF = fgDayRpt.Item(i, 6)
-            xG = fgDayRpt.Item(i, 7)
+            vTimeB = fgDayRpt.Item(i, FGDAYRPT_TIMEB)
+            vTimeE = fgDayRpt.Item(i, FGDAYRPT_TIMEE)
 
-            CalcTimeSales(cNDate, xF, xG, xX, xB, xI, xJ, xL, xM, xN, ld, lj)
+            CalcTimeSales(cNDate, vTimeB, vTimeE, vOut1, vOut2, vOut3, vOut4, vOut5, vOut6, vAmt, vCustCount, vOut7)
             If chkNetSales.Checked Then
-                dTmp = xN
+                vSales = vAmt
             Else
-                dTmp = xX
+                vSales = vOut1
             End If
-            ' Ndays is reset for each day, so the running total only adds up that day's slots, top
+            ' vSumAmt is reset for each day, so the running total only adds up that day's slots, top
             ' row to bottom.
-            Ndays = Ndays + dTmp
+            vSumAmt = vSumAmt + vSales
             ' With running totals on, only the sales grid is cumulative. The average below still
             ' uses this slot's own value.
             If chkCalcSum.Checked Then
-                fgDayRpt.Item(i, i_Day) = Ndays
+                fgDayRpt.Item(i, i_Day) = vSumAmt
             Else
-                fgDayRpt.Item(i, i_Day) = dTmp
+                fgDayRpt.Item(i, i_Day) = vSales
             End If
 
 
             ' 取平均客單價  當日營業額 / 當日客數
-            If lj = 0 Then
+            If vOut7 = 0 Then
                 ' With no customers, the slot's sales value is shown as the average, which avoids
                 ' dividing by zero.
-                pre_j = dTmp
+                vAvg = vSales
             Else
                 ' Rounds half up to 2 decimals. For example, 1000 / 3 gives Int(33333.33 + 0.5) /
                 ' 100 = 333.33.
-                pre_j = Int((dTmp * 100) / lj + 0.5) / 100
+                vAvg = Int((vSales * 100) / vOut7 + 0.5) / 100
             End If
 
             ' fgDayRpt2 sits one row lower than fgDayRpt and has two columns per day: 2n-1 for
             ' customers and 2n for the average. Day 3 uses columns 5 and 6.
-            fgDayRpt2.Item(i + 1, (i_Day * 2) - 1) = lj
-            fgDayRpt2.Item(i + 1, i_Day * 2) = pre_j
+            fgDayRpt2.Item(i + 1, (i_Day * 2) - 1) = vOut7
+            fgDayRpt2.Item(i + 1, i_Day * 2) = vAvg
         Next
 
         DoEvents()
@@ -90,34 +88,34 @@ Partial Public Class fmAP302
         cNDate = DateAdd(DateInterval.Day, -1, CDate(cNDate))
         msg = _T("計算日期", "") & ":" & Format(cNDate, gCalendar)
         DisplblMsg(lblMsg, msg, 0)
-        Ndays = 0
+        vSumAmt = 0
         For i = 2 To fgDayRpt.Rows - 1
-            xF = fgDayRpt.Item(i, 6)
-            xG = fgDayRpt.Item(i, 7)
+            vTimeB = fgDayRpt.Item(i, FGDAYRPT_TIMEB)
+            vTimeE = fgDayRpt.Item(i, FGDAYRPT_TIMEE)
 
-            CalcTimeSales(cNDate, xF, xG, xX, xB, xI, xJ, xL, xM, xN, ld, lj)
+            CalcTimeSales(cNDate, vTimeB, vTimeE, vOut1, vOut2, vOut3, vOut4, vOut5, vOut6, vAmt, vCustCount, vOut7)
             If chkNetSales.Checked Then
-                dTmp = xN
+                vSales = vAmt
             Else
-                dTmp = xX
+                vSales = vOut1
             End If
-            Ndays = Ndays + dTmp
+            vSumAmt = vSumAmt + vSales
             If chkCalcSum.Checked Then
-                fgDayRpt.Item(i, i_Day) = Ndays
+                fgDayRpt.Item(i, i_Day) = vSumAmt
             Else
-                fgDayRpt.Item(i, i_Day) = dTmp
+                fgDayRpt.Item(i, i_Day) = vSales
             End If
 
 
             ' 取平均客單價  當日營業額 / 當日客數
-            If lj = 0 Then
-                pre_j = dTmp
+            If vOut7 = 0 Then
+                vAvg = vSales
             Else
-                pre_j = Int((dTmp * 100) / lj + 0.5) / 100
+                vAvg = Int((vSales * 100) / vOut7 + 0.5) / 100
             End If
 
-            fgDayRpt2.Item(i + 1, (i_Day * 2) - 1) = lj
-            fgDayRpt2.Item(i + 1, i_Day * 2) = pre_j
+            fgDayRpt2.Item(i + 1, (i_Day * 2) - 1) = vOut7
+            fgDayRpt2.Item(i + 1, i_Day * 2) = vAvg
         Next
 
         DoEvents()
@@ -127,34 +125,34 @@ Partial Public Class fmAP302
         cNDate = DateAdd(DateInterval.Day, -2, CDate(cNDate))
         msg = _T("計算日期", "") & ":" & Format(cNDate, gCalendar)
         DisplblMsg(lblMsg, msg, 0)
-        Ndays = 0
+        vSumAmt = 0
         For i = 2 To fgDayRpt.Rows - 1
-            xF = fgDayRpt.Item(i, 6)
-            xG = fgDayRpt.Item(i, 7)
+            vTimeB = fgDayRpt.Item(i, FGDAYRPT_TIMEB)
+            vTimeE = fgDayRpt.Item(i, FGDAYRPT_TIMEE)
 
-            CalcTimeSales(cNDate, xF, xG, xX, xB, xI, xJ, xL, xM, xN, ld, lj)
+            CalcTimeSales(cNDate, vTimeB, vTimeE, vOut1, vOut2, vOut3, vOut4, vOut5, vOut6, vAmt, vCustCount, vOut7)
             If chkNetSales.Checked Then
-                dTmp = xN
+                vSales = vAmt
             Else
-                dTmp = xX
+                vSales = vOut1
             End If
-            Ndays = Ndays + dTmp
+            vSumAmt = vSumAmt + vSales
             If chkCalcSum.Checked Then
-                fgDayRpt.Item(i, i_Day) = Ndays
+                fgDayRpt.Item(i, i_Day) = vSumAmt
             Else
-                fgDayRpt.Item(i, i_Day) = dTmp
+                fgDayRpt.Item(i, i_Day) = vSales
             End If
 
 
             ' 取平均客單價  當日營業額 / 當日客數
-            If lj = 0 Then
-                pre_j = dTmp
+            If vOut7 = 0 Then
+                vAvg = vSales
             Else
-                pre_j = Int((dTmp * 100) / lj + 0.5) / 100
+                vAvg = Int((vSales * 100) / vOut7 + 0.5) / 100
             End If
 
-            fgDayRpt2.Item(i + 1, (i_Day * 2) - 1) = lj
-            fgDayRpt2.Item(i + 1, i_Day * 2) = pre_j
+            fgDayRpt2.Item(i + 1, (i_Day * 2) - 1) = vOut7
+            fgDayRpt2.Item(i + 1, i_Day * 2) = vAvg
         Next
 
         DoEvents()
@@ -164,34 +162,34 @@ Partial Public Class fmAP302
         cNDate = DateAdd(DateInterval.Day, -7, CDate(cNDate))
         msg = _T("計算日期", "") & ":" & Format(cNDate, gCalendar)
         DisplblMsg(lblMsg, msg, 0)
-        Ndays = 0
+        vSumAmt = 0
         For i = 2 To fgDayRpt.Rows - 1
-            xF = fgDayRpt.Item(i, 6)
-            xG = fgDayRpt.Item(i, 7)
+            vTimeB = fgDayRpt.Item(i, FGDAYRPT_TIMEB)
+            vTimeE = fgDayRpt.Item(i, FGDAYRPT_TIMEE)
 
-            CalcTimeSales(cNDate, xF, xG, xX, xB, xI, xJ, xL, xM, xN, ld, lj)
+            CalcTimeSales(cNDate, vTimeB, vTimeE, vOut1, vOut2, vOut3, vOut4, vOut5, vOut6, vAmt, vCustCount, vOut7)
             If chkNetSales.Checked Then
-                dTmp = xN
+                vSales = vAmt
             Else
-                dTmp = xX
+                vSales = vOut1
             End If
-            Ndays = Ndays + dTmp
+            vSumAmt = vSumAmt + vSales
             If chkCalcSum.Checked Then
-                fgDayRpt.Item(i, i_Day) = Ndays
+                fgDayRpt.Item(i, i_Day) = vSumAmt
             Else
-                fgDayRpt.Item(i, i_Day) = dTmp
+                fgDayRpt.Item(i, i_Day) = vSales
             End If
 
 
             ' 取平均客單價  當日營業額 / 當日客數
-            If lj = 0 Then
-                pre_j = dTmp
+            If vOut7 = 0 Then
+                vAvg = vSales
             Else
-                pre_j = Int((dTmp * 100) / lj + 0.5) / 100
+                vAvg = Int((vSales * 100) / vOut7 + 0.5) / 100
             End If
 
-            fgDayRpt2.Item(i + 1, (i_Day * 2) - 1) = lj
-            fgDayRpt2.Item(i + 1, i_Day * 2) = pre_j
+            fgDayRpt2.Item(i + 1, (i_Day * 2) - 1) = vOut7
+            fgDayRpt2.Item(i + 1, i_Day * 2) = vAvg
 
         Next
 
@@ -200,34 +198,34 @@ Partial Public Class fmAP302
         cNDate = DateAdd(DateInterval.Day, -14, CDate(cNDate))
         msg = _T("計算日期", "") & ":" & Format(cNDate, gCalendar)
         DisplblMsg(lblMsg, msg, 0)
-        Ndays = 0
+        vSumAmt = 0
         For i = 2 To fgDayRpt.Rows - 1
-            xF = fgDayRpt.Item(i, 6)
-            xG = fgDayRpt.Item(i, 7)
+            vTimeB = fgDayRpt.Item(i, FGDAYRPT_TIMEB)
+            vTimeE = fgDayRpt.Item(i, FGDAYRPT_TIMEE)
 
-            CalcTimeSales(cNDate, xF, xG, xX, xB, xI, xJ, xL, xM, xN, ld, lj)
+            CalcTimeSales(cNDate, vTimeB, vTimeE, vOut1, vOut2, vOut3, vOut4, vOut5, vOut6, vAmt, vCustCount, vOut7)
             If chkNetSales.Checked Then
-                dTmp = xN
+                vSales = vAmt
             Else
-                dTmp = xX
+                vSales = vOut1
             End If
-            Ndays = Ndays + dTmp
+            vSumAmt = vSumAmt + vSales
             If chkCalcSum.Checked Then
-                fgDayRpt.Item(i, i_Day) = Ndays
+                fgDayRpt.Item(i, i_Day) = vSumAmt
             Else
-                fgDayRpt.Item(i, i_Day) = dTmp
+                fgDayRpt.Item(i, i_Day) = vSales
             End If
 
 
             ' 取平均客單價  當日營業額 / 當日客數
-            If lj = 0 Then
-                pre_j = dTmp
+            If vOut7 = 0 Then
+                vAvg = vSales
             Else
-                pre_j = Int((dTmp * 100) / lj + 0.5) / 100
+                vAvg = Int((vSales * 100) / vOut7 + 0.5) / 100
             End If
 
-            fgDayRpt2.Item(i + 1, (i_Day * 2) - 1) = lj
-            fgDayRpt2.Item(i + 1, i_Day * 2) = pre_j
+            fgDayRpt2.Item(i + 1, (i_Day * 2) - 1) = vOut7
+            fgDayRpt2.Item(i + 1, i_Day * 2) = vAvg
         Next
 
 
@@ -257,12 +255,6 @@ ErrHand:
 
     Private Sub chkDispCustPrice_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkDispCustPrice.CheckedChanged
         On Error GoTo ErrHand
-
-        Dim sql As String
-        Dim msg As String
-
-        msg = ""
-        sql = ""
 
         ' Only one of the two grids is visible at a time.
         If chkDispCustPrice.Checked Then

@@ -27,8 +27,7 @@ Partial Public Class fmAP302
     Private components As System.ComponentModel.IContainer
 
     ''' <summary>
-    ''' These two values are compile-time constants, so nothing can change them at run time, and any
-    ''' code using both together sees 6 and 7.
+    ''' fgDayRpt's columns with each slot's start and end time.
     ''' </summary>
     Private Const FGDAYRPT_TIMEB As Integer = 6
     Private Const FGDAYRPT_TIMEE As Integer = 7
