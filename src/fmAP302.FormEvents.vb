@@ -63,7 +63,7 @@ Partial Public Class fmAP302
         GridFunc.FGLoad(fgDayRpt, vSQL)
         fgDayRpt.ColWidth(0) = 100
 
-        '초기화
+        '初始化
         fgDayRpt2.MergeCells = C1.Win.C1FlexGrid.Classic.MergeSettings.flexMergeFree
         ' Each date appears twice so that MergeRow joins the pair into one caption over its count
         ' and average-per-customer columns.
@@ -206,7 +206,7 @@ ErrHand:
 
     Private Sub lblDate_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblDate.DoubleClick
         On Error GoTo ErrHand
-        Dim strMsg As String = "", strTmp As String = ""
+        Dim strMsg As String = ""
 
         If FileExists(gLOGFile) = True Then
             OpenTxtFile(gLOGFile)
@@ -224,7 +224,7 @@ ErrHand:
 
     Private Sub lblMode_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblMode.DoubleClick
         On Error GoTo ErrHand
-        Dim strMsg As String = "", strTmp As String = ""
+        Dim strMsg As String = ""
 
         If FileExists(gERRFile) = True Then
             OpenTxtFile(gERRFile)
@@ -334,10 +334,10 @@ ErrHand:
 
     Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
         Dim lodDate, lodDate2 As Object
-        Dim KK As Integer
-        Dim lsUNDER As String : Dim KK1 As Object
+        Dim vDay As Integer
+        Dim lsUNDER As String : Dim vNextDate As Object
         Dim vstr1, vstr2, vstr3 As Object
-        Dim vHeader, vTableHeader, vWhere As String
+        Dim vHeader, vTableHeader, vLine As String
         Dim ll_range1, ll_range2, ll_current, ll_i As Object
         On Error GoTo ErrHand
         Dim aDateE As Date, aDateS As Date
@@ -392,7 +392,7 @@ ErrHand:
         End If
 
 ' Each pass prints one block for a Monday-to-Sunday week. On the first pass aDateS is the user's
-' start date; after that it is the KK1 value from the previous pass.
+' start date; after that it is the vNextDate value from the previous pass.
 getNextDate:
         aDateS = CDate(ldwsDayS)
         aWeekDay = Weekday(aDateS, FirstDayOfWeek.Monday)
@@ -409,12 +409,12 @@ getNextDate:
         vTableHeader = " #"
         lsUNDER = " ##"
 
-        For KK = 1 To 7
-            lodDate2 = DateAdd(DateInterval.Day, KK - 1, lodDate)
-            vTableHeader = vTableHeader & _T("週", "") & ChineseNum(KK) & "(" & FormatFS(lodDate2, "MM.DD") & ")#"
+        For vDay = 1 To 7
+            lodDate2 = DateAdd(DateInterval.Day, vDay - 1, lodDate)
+            vTableHeader = vTableHeader & _T("週", "") & ChineseNum(vDay) & "(" & FormatFS(lodDate2, "MM.DD") & ")#"
             ' The doubled "#" adds an empty cell after each day, so this copy has the same slot,
             ' time and 7 × 2 columns as the detail rows.
-            lsUNDER = lsUNDER & _T("週", "") & ChineseNum(KK) & "(" & FormatFS(lodDate2, "MM.DD") & ")##"
+            lsUNDER = lsUNDER & _T("週", "") & ChineseNum(vDay) & "(" & FormatFS(lodDate2, "MM.DD") & ")##"
         Next
 
         frmPrintForm.vsp.AddTable(vHeader, "", vTableHeader)
@@ -449,13 +449,13 @@ getNextDate:
             vstr2 = fg0.Item(ll_i, 1)
             vstr3 = fg0.Item(ll_i, 2)
 
-            vWhere = " "
-            vWhere = vWhere & vstr1 & "#"
-            vWhere = vWhere & vstr2 & "-" & vstr3 & "#"
-            vWhere = vWhere & MakeTimeRptStr(aDateS, aDateE, vstr2, vstr3, KK1)
+            vLine = " "
+            vLine = vLine & vstr1 & "#"
+            vLine = vLine & vstr2 & "-" & vstr3 & "#"
+            vLine = vLine & MakeTimeRptStr(aDateS, aDateE, vstr2, vstr3, vNextDate)
 
-            frmPrintForm.vsp.AddTable(vHeader, "", vWhere)
-            Call frmPrintForm.AddFGLine(vWhere)
+            frmPrintForm.vsp.AddTable(vHeader, "", vLine)
+            Call frmPrintForm.AddFGLine(vLine)
         Next
 
         vstr1 = _T("合計", "")
@@ -465,13 +465,13 @@ getNextDate:
         vstr2 = fg0.Item(1, 1)
         vstr3 = fg0.Item(fg0.Rows - 1, 2)
 
-        vWhere = " "
-        vWhere = vWhere & vstr1 & "#"
-        vWhere = vWhere & vstr2 & "-" & vstr3 & "#"
-        vWhere = vWhere & MakeTimeRptStr(aDateS, aDateE, vstr2, vstr3, KK1)
+        vLine = " "
+        vLine = vLine & vstr1 & "#"
+        vLine = vLine & vstr2 & "-" & vstr3 & "#"
+        vLine = vLine & MakeTimeRptStr(aDateS, aDateE, vstr2, vstr3, vNextDate)
 
-        frmPrintForm.vsp.AddTable(vHeader, "", vWhere)
-        Call frmPrintForm.AddFGLine(vWhere)
+        frmPrintForm.vsp.AddTable(vHeader, "", vLine)
+        Call frmPrintForm.AddFGLine(vLine)
 
         ll_range1 = frmPrintForm.vsp.CurrentY
         ' Height of the block just printed plus 500 twips. If the block ran from 1000 to 5000,
@@ -480,9 +480,9 @@ getNextDate:
         ll_range2 = ll_range1 - ll_current + 500
 
 
-        ' The next week's start comes only from KK1, which this method never assigns itself.
-        ' Blocks keep printing until it passes aDateE.
-        ldwsDayS = KK1
+        ' MakeTimeRptStr sets vNextDate to the day after the week it filled. Blocks keep printing
+        ' until it passes aDateE.
+        ldwsDayS = vNextDate
         If ldwsDayS <= aDateE Then
             If frmPrintForm.vsp.CurrentY > (frmPrintForm.vsp.PageHeight - frmPrintForm.vsp.MarginBottom - ll_range2) Then
                 Call frmPrintForm.vsp.NewPage()
