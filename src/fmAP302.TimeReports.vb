@@ -210,8 +210,7 @@ ErrHand:
                         " TimeB," & _
                         " TimeE," & _
                         " Remark"
-                vSQL = vSQL & " From RPTTIME" & _
-                        "SET"
+                vSQL = vSQL & " From RPTTIMESET"
                 vSQL = vSQL & _
                         "  ORDER BY ListNo"
                 ' The slots are queried again for every day because the loop below reads the
