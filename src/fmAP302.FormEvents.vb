@@ -398,7 +398,7 @@ getNextDate:
         aWeekDay = Weekday(aDateS, FirstDayOfWeek.Monday)
         ' Steps back to the Monday of aDateS's week. For example, a Wednesday gives aWeekDay 3, so
         ' lodDate is two days earlier. A Monday gives 1 and stays put.
-        lodDate = DateAdd(DateInterval.Day, ((aWeekDay - 1) * (-1)), CVDate(aDateS))
+        lodDate = DateAdd(DateInterval.Day, ((aWeekDay - 1) * (-1)), aDateS)
 
         frmPrintForm.vsp.CurrentY = frmPrintForm.vsp.CurrentY + 200
         ll_current = frmPrintForm.vsp.CurrentY

@@ -35,8 +35,7 @@ Partial Public Class fmAP302
             ' separators stay intact.
             Call bmBK3.CalcTimeSales(vDate, _
                 pvTimeB, pvTimeE, vOut1, vOut2, vOut3, vOut4, vOut5, vOut6, vAmt, vCustCount, vOut7)
-            vOut1 = vAmt
-            vOut1 = bmBase.FormatFS(vOut1, "#,##0")
+            vOut1 = bmBase.FormatFS(vAmt, "#,##0")
             vData = vData & vCustCount & "#"     '客數
             vData = vData & vOut1 & "#"     '營收
             vDate = DateAdd(DateInterval.Day, 1, CDate(vDate))
@@ -216,8 +215,6 @@ ErrHand:
                 ' The slots are queried again for every day because the loop below reads the
                 ' recordset to EOF.
                 rsTime = goFC.Execute(vSQL, )
-                If rsTime.EOF Then
-                End If
                 .AddTable(vColFmt, vColHead, "")
                 frmPrint.AddFGLine(vColHead)
 
